@@ -57,7 +57,7 @@ Public Class Form1
         ToolStripStatusLabel2.Text = "Намерени: "
         ' Records and photos live under a fixed folder, C:\profiles; this makes sure its images
         ' subfolder exists before any photo is attached or moved.
-        If My.Computer.FileSystem.DirectoryExists("C:\profiles\images") = True Then Else MkDir("C:\profiles\images")
+        If My.Computer.FileSystem.DirectoryExists(IO.Path.Combine("C:\profiles", "images")) = True Then Else MkDir(IO.Path.Combine("C:\profiles", "images"))
     End Sub
 
     Private Sub SaveStatus_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveStatus.CheckedChanged

@@ -94,9 +94,9 @@ Module Module1
 
     Public Function OpenData() As Integer
 
-        If File.Exists("C:\profiles\" & Form1.ListFiles.Text) = True Then
+        If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFiles.Text)) = True Then
 
-            Dim Reader As StreamReader = New StreamReader("C:\profiles\" & Form1.ListFiles.Text)
+            Dim Reader As StreamReader = New StreamReader(IO.Path.Combine("C:\profiles", Form1.ListFiles.Text))
 
 
             Form1.txtOpenFile.Text = Reader.ReadToEnd()
@@ -111,9 +111,9 @@ Module Module1
         ' ListRes and ListFind are parallel, so the chosen display row picks its file name.
         Form1.ListFind.SelectedIndex = Form1.ListRes.SelectedIndex
 
-        If File.Exists("C:\profiles\" & Form1.ListFind.Text) = True Then
+        If File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) = True Then
 
-            Dim Reader As StreamReader = New StreamReader("C:\profiles\" & Form1.ListFind.Text)
+            Dim Reader As StreamReader = New StreamReader(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
             Form1.txtDataSet.Text = Reader.ReadToEnd()
             Reader.Close()
             Form1.txtDataSet.Select(0, 0)
@@ -221,7 +221,7 @@ Module Module1
             MkDir("C:\profiles")
         End If
 
-        Dim Write As New System.IO.StreamWriter("C:\profiles\" & NameFiles)
+        Dim Write As New System.IO.StreamWriter(IO.Path.Combine("C:\profiles", NameFiles))
         Write.WriteLine(savedata)
         Write.Close()
 
@@ -293,8 +293,8 @@ Module Module1
         Select Case MsgBox("Да се изтрие ли " & Form1.Name1.Text & " " & Form1.Name3.Text & " ?", MsgBoxStyle.YesNo)
 
             Case MsgBoxResult.Yes
-                If IO.File.Exists("C:\profiles\" & Form1.ListFind.Text) = True Then
-                    My.Computer.FileSystem.DeleteFile("C:\profiles\" & Form1.ListFind.Text)
+                If IO.File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) = True Then
+                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
                 End If
 
                 Form1.ListFind.Items.Clear()
@@ -350,6 +350,7 @@ Module Module1
 
     Public Function MovePics() As Integer
 
+        CountImage = 0
         On Error Resume Next
 
 
@@ -368,7 +369,7 @@ Module Module1
 
             ' The copy keeps only the file name, so two pictures with the same name in different
             ' folders land on the same target.
-            NewCopy = "C:\profiles\images\" & pname
+            NewCopy = IO.Path.Combine("C:\profiles", "images", pname)
 
             If Not FileToCopy = "" Then
 
@@ -470,7 +471,7 @@ Module Module1
     Public Function ImageSaveAsNew() As Integer
 
         If Not ImageNameNew = "" Then
-            Form1.PictureBox1.Image.Save("C:\profiles\" & ImageNameNew & ".jpg")
+            Form1.PictureBox1.Image.Save(IO.Path.Combine("C:\profiles", ImageNameNew & ".jpg"))
             MsgBox("Файла е записан в папка: 'C:\profiles'. Промените НЕ важат за текущата !" & vbNewLine & "За да се визуализира, трябва да бъде посочен !", MsgBoxStyle.Information, "ProFiles")
 
         End If
