@@ -470,6 +470,7 @@ Module Module1
 
     Public Function ImageSaveAsNew() As Integer
 
+        ImageNameNew = Form2.txtNameNew.Text
         If Not ImageNameNew = "" Then
             Form1.PictureBox1.Image.Save(IO.Path.Combine("C:\profiles", ImageNameNew & ".jpg"))
             MsgBox("Файла е записан в папка: 'C:\profiles'. Промените НЕ важат за текущата !" & vbNewLine & "За да се визуализира, трябва да бъде посочен !", MsgBoxStyle.Information, "ProFiles")
@@ -517,8 +518,6 @@ Module Module1
         WaterPosition2 = Convert.ToInt32(Form2.Pos2.Value)
         WaterSize = Form2.ComboBox1.Text
         PutInPic()
-        ' Read after PutInPic, so the name is only used by a later ImageSaveAsNew call.
-        ImageNameNew = Form2.txtNameNew.Text
 
 
     End Function
