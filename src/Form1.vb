@@ -20,6 +20,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Randomize()
         '- попълване на комбобоксове
         FilesView()
         ' Index 0, "Не", means none. Indexes 1 to 5 equal the count.
