@@ -96,6 +96,14 @@ Module Ui
         Put("anna.dat", "Anna", "Ivanova", "Petrova", "2", "3", "4", "5", "Sofia", "0888", "a@b.c", "School", "1", "2", photo, "01:02/03.04.2005", "06:07/08.09.2010")
     End Sub
 
+    ' Starts the program with Anna's record, opens it and turns to add and update mode.
+    Sub OpenAnna(Optional photo As String = "")
+        PutAnna(photo)
+        Start()
+        Form1.ListRes.SelectedIndex = 0 : Form1.btnOpen.PerformClick()
+        Form1.SaveStatus.PerformClick()
+    End Sub
+
     Sub PutBoris(Optional photo As String = "")
         Put("boris.dat", "Boris", "-", "Georgiev", "1", "0", "0", "0", "-", "-", "-", "-", "0", "0", photo, "x", "y")
     End Sub

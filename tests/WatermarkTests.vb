@@ -7,16 +7,9 @@ Imports Xunit
 ' Job 12: the watermark dialog, opened from Form1 on a record whose photo is a white picture.
 Public Class WatermarkTests
 
-    Private Sub OpenAnnaWithPhoto()
-        PutAnna(Photo("face.png"))
-        Start()
-        Form1.ListRes.SelectedIndex = 0 : Form1.btnOpen.PerformClick()
-        Form1.SaveStatus.PerformClick()
-    End Sub
-
     <Fact> Sub DrawsTheNameInTheChosenSizeColourAndPosition()
         Run(Sub()
-                OpenAnnaWithPhoto()
+                OpenAnna(Photo("face.png"))
                 Dim shown As Image = Nothing
                 OnDialog("Form2", Sub(f)
                                       Form2.ComboBox1.SelectedIndex = 2 : Form2.ComboBox2.SelectedIndex = 2
@@ -38,7 +31,7 @@ Public Class WatermarkTests
 
     <Fact> Sub NewRecordSavesTheMarkedPictureUnderTheNameTyped()
         Run(Sub()
-                OpenAnnaWithPhoto()
+                OpenAnna(Photo("face.png"))
                 OnDialog("Form2", Sub(f)
                                       Form2.RadioButton2.Checked = True
                                       Form2.txtNameNew.Text = "my mark?:*<>|""/\'!="
@@ -59,7 +52,7 @@ Public Class WatermarkTests
 
     <Fact> Sub UpdateCurrentWritesTheMarkOverThePhotoAtTheNextRecordSave()
         Run(Sub()
-                OpenAnnaWithPhoto()
+                OpenAnna(Photo("face.png"))
                 OnDialog("Form2", Sub(f) f.Close())
                 Form1.WaterMark.PerformClick()
                 Assert.False(Marked(Image.FromFile(Form1.PicSet.Text)))
@@ -70,7 +63,7 @@ Public Class WatermarkTests
 
     <Fact> Sub CancelDropsTheMark()
         Run(Sub()
-                OpenAnnaWithPhoto()
+                OpenAnna(Photo("face.png"))
                 OnDialog("Form2", Sub(f)
                                       Assert.True(Marked(Form1.PictureBox1.Image))
                                       Form2.Button2.PerformClick()
