@@ -90,8 +90,9 @@ Public Class Form1
     End Sub
 
     Private Sub btnSaveData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveData.Click
-        ' sex is only assigned when a radio button is checked. The save check below requires it to
-        ' be nonzero.
+        ' sex follows the two radio buttons: 0 when neither is checked, which the save check below
+        ' refuses.
+        sex = 0
         If SexMan.Checked = True Then sex = 1
         If SexWomen.Checked = True Then sex = 2
         ' Empty optional fields are replaced with "-" in the form itself, so they show "-" after

@@ -67,6 +67,21 @@ Public Class JobTests
             End Sub)
     End Sub
 
+    <Fact> Sub Job03_AfterNewASaveWithoutSexIsRefusedThoughTheRecordBeforeHadOne()
+        Run(Sub()
+                Start()
+                Form1.SaveStatus.PerformClick()
+                Form1.Name1.Text = "Georgi" : Form1.SexMan.Checked = True
+                Form1.btnSaveData.PerformClick()
+                Form1.NewRecordToolStripMenuItem.PerformClick()
+                Form1.Name1.Text = "Elena"
+                Answer()
+                Form1.btnSaveData.PerformClick()
+                Assert.StartsWith("Не е въведено първо име и пол !", Said)
+                Assert.Single(Directory.GetFiles("C:\profiles", "*.dat"))
+            End Sub)
+    End Sub
+
     <Fact> Sub Job04_SearchByPartOfTheName()
         Run(Sub()
                 PutAnna()
