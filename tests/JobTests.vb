@@ -146,6 +146,26 @@ Public Class JobTests
             End Sub)
     End Sub
 
+    <Fact> Sub Job07_ARecordJustSavedIsTheOneThatTheNextSaveAndDeleteTake()
+        Run(Sub()
+                Start()
+                Form1.SaveStatus.PerformClick()
+                Form1.Name1.Text = "Elena" : Form1.SexWomen.Checked = True
+                Form1.btnSaveData.PerformClick()
+                Dim saved = Directory.GetFiles("C:\profiles", "*.dat").Single()
+                Dim created = File.ReadAllLines(saved)(14)
+                Form1.Addres.Text = "Burgas"
+                Form1.btnSaveData.PerformClick()
+                Assert.Equal({saved}, Directory.GetFiles("C:\profiles", "*.dat"))
+                Dim lines = File.ReadAllLines(saved)
+                Assert.Equal({"Elena", "Burgas", created}, {lines(0), lines(7), lines(14)})
+                Answer(DialogResult.Yes)
+                Form1.btnEraseData.PerformClick()
+                Assert.False(File.Exists(saved))
+                Assert.Equal("Общо: 0", Form1.ToolStripStatusLabel1.Text)
+            End Sub)
+    End Sub
+
     <Fact> Sub Job08_DeleteARecordOnlyAfterYes()
         Run(Sub()
                 OpenAnna()
