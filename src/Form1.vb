@@ -103,21 +103,24 @@ Public Class Form1
         If PhoneN.Text = "" Then PhoneN.Text = "-"
         If email.Text = "" Then email.Text = "-"
         If workplace.Text = "" Then workplace.Text = "-"
+        ' The opened record's row: a refused save keeps it, an accepted one takes the file just saved.
+        Dim opened As String = ""
+        If NameopenedF = True Then opened = ListFind.Text
         If Name1.Text <> "" And sex <> 0 Then
             ' NameopenedF is set True after a save and reset to False by the "new record" menu
             ' item: the record just saved is the opened one, as DataRead leaves it, with its row
             ' selected and its dates shown. ZapisData has refreshed the list; its items, and
             ' NameFiles after an update, are file names on Windows and full paths under Mono.
-            ReplaceCharatersText() : setName() : ZapisData() : NameopenedF = True
-            For i = 0 To ListFind.Items.Count - 1
-                If IO.Path.GetFileName(ListFind.Items(i)) = IO.Path.GetFileName(NameFiles) Then ListRes.SelectedIndex = i : ListFind.SelectedIndex = i
-            Next
+            ReplaceCharatersText() : setName() : ZapisData() : NameopenedF = True : opened = NameFiles
             ToolStripStatusLabel5.Text = CreateDate : ToolStripStatusLabel7.Text = UpdDate
         Else
             MsgBox("Не е въведено първо име и пол !" & Chr(13) & Chr(10) & "Необходимо условие за създаване на запис !", MsgBoxStyle.Information, "ProFiles")
             ' The list and total are refreshed even when the save was refused.
             FilesView() : ToolStripStatusLabel1.Text = "Общо: " & ListFiles.Items.Count
         End If
+        For i = 0 To ListFind.Items.Count - 1
+            If IO.Path.GetFileName(ListFind.Items(i)) = IO.Path.GetFileName(opened) Then ListRes.SelectedIndex = i : ListFind.SelectedIndex = i
+        Next
     End Sub
 
     Private Sub btnEraseData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEraseData.Click

@@ -166,6 +166,36 @@ Public Class JobTests
             End Sub)
     End Sub
 
+    <Fact> Sub Job07_AfterARefusedSaveTheOpenedRecordIsStillTheOneSavedAndDeleted()
+        Run(Sub()
+                Start()
+                Form1.SaveStatus.PerformClick()
+                Form1.Name1.Text = "Georgi" : Form1.SexMan.Checked = True : Form1.Addres.Text = "Sofia"
+                Form1.btnSaveData.PerformClick()
+                Dim georgi = Directory.GetFiles("C:\profiles", "*.dat").Single()
+                Form1.NewRecordToolStripMenuItem.PerformClick()
+                Form1.Name1.Text = "Elena" : Form1.SexWomen.Checked = True
+                Form1.btnSaveData.PerformClick()
+                Dim elena = Directory.GetFiles("C:\profiles", "*.dat").Single(Function(f) f <> georgi)
+                Dim elenaText = File.ReadAllText(elena)
+                Form1.ListRes.SelectedIndex = Form1.ListRes.FindString("Georgi") : Form1.btnOpen.PerformClick()
+                Form1.Name1.Text = ""
+                Answer()
+                Form1.btnSaveData.PerformClick()
+                Assert.StartsWith("Не е въведено първо име и пол !", Said)
+                Form1.Name1.Text = "Georgii" : Form1.Addres.Text = "Varna"
+                Form1.btnSaveData.PerformClick()
+                Assert.Equal(2, Directory.GetFiles("C:\profiles", "*.dat").Length)
+                Dim lines = File.ReadAllLines(georgi)
+                Assert.Equal({"Georgii", "Varna"}, {lines(0), lines(7)})
+                Assert.Equal(elenaText, File.ReadAllText(elena))
+                Answer(DialogResult.Yes)
+                Form1.btnEraseData.PerformClick()
+                Assert.False(File.Exists(georgi))
+                Assert.True(File.Exists(elena))
+            End Sub)
+    End Sub
+
     <Fact> Sub Job08_DeleteARecordOnlyAfterYes()
         Run(Sub()
                 OpenAnna()
