@@ -120,9 +120,10 @@ Module Module1
 
         End If
 
-        ' Marks the form as holding an existing file, so ZapisData overwrites it instead of
-        ' creating a new one.
+        ' Marks the form as holding an existing file and keeps its name, so ZapisData overwrites it
+        ' instead of creating a new one, even after a search or refresh has cleared the selection.
         NameopenedF = True
+        NameFiles = Form1.ListFind.Text
 
 
         ' Set after the file is loaded, so a short record skips the missing lines and leaves those
@@ -173,13 +174,8 @@ Module Module1
 
         GetVreme()
 
-        If NameopenedF = True Then
-            NameFiles = Form1.ListFind.Text
-
-        End If
-
         ' A new record gets a fresh eight-character name; an opened one is rewritten under its own
-        ' file name.
+        ' file name, kept in NameFiles by DataRead or by the save that made it.
         If NameopenedF = False Then
             setName()
             NameFiles = symbolchr & ".dat"
@@ -293,8 +289,8 @@ Module Module1
         Select Case MsgBox("Да се изтрие ли " & Form1.Name1.Text & " " & Form1.Name3.Text & " ?", MsgBoxStyle.YesNo)
 
             Case MsgBoxResult.Yes
-                If IO.File.Exists(IO.Path.Combine("C:\profiles", Form1.ListFind.Text)) = True Then
-                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine("C:\profiles", Form1.ListFind.Text))
+                If IO.File.Exists(IO.Path.Combine("C:\profiles", NameFiles)) = True Then
+                    My.Computer.FileSystem.DeleteFile(IO.Path.Combine("C:\profiles", NameFiles))
                 End If
 
                 Form1.ListFind.Items.Clear()

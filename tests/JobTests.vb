@@ -143,6 +143,11 @@ Public Class JobTests
                 Dim lines = File.ReadAllLines(Directory.GetFiles("C:\profiles", "*.dat").Single())
                 Assert.Equal({"Anna", "Varna", "01:02/03.04.2005"}, {lines(0), lines(7), lines(14)})
                 Assert.Matches("^\d\d:\d\d/" & Date.Today.ToString("dd.MM.yyyy") & "$", lines(15))
+                ' Опресни clears the list's selection; the next save still rewrites the opened record.
+                Form1.btnShowAll.PerformClick()
+                Form1.PhoneN.Text = "0999"
+                Form1.btnSaveData.PerformClick()
+                Assert.Equal("0999", File.ReadAllLines(Path.Combine("C:\profiles", "anna.dat"))(8))
             End Sub)
     End Sub
 
@@ -203,6 +208,7 @@ Public Class JobTests
                 Form1.btnEraseData.PerformClick()
                 Assert.Equal("Да се изтрие ли Anna Petrova ?", Said)
                 Assert.True(File.Exists(Path.Combine("C:\profiles", "anna.dat")))
+                Form1.btnShowAll.PerformClick()
                 Answer(DialogResult.Yes)
                 Form1.btnEraseData.PerformClick()
                 Assert.False(File.Exists(Path.Combine("C:\profiles", "anna.dat")))
