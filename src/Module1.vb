@@ -371,7 +371,8 @@ Module Module1
 
                 If IO.File.Exists(FileToCopy) Then
 
-                    IO.File.Copy(FileToCopy, NewCopy)
+                    ' Makes the images folder when it is gone and replaces an older copy.
+                    My.Computer.FileSystem.CopyFile(FileToCopy, NewCopy, True)
 
                     CountImage = CountImage + 1
 

@@ -274,12 +274,17 @@ Public Class JobTests
                 PutBoris(Photo("boris.png"))
                 Put("vera.dat", "Vera", "-", "Koleva", "2", "0", "0", "0", "-", "-", "-", "-", "0", "0", "", "x", "y")
                 Form1.btnShowAll.PerformClick()
+                ' An older copy of Anna's photo is replaced; before the second run the folder itself is gone.
+                Dim copies = Path.Combine("C:\profiles", "images")
+                File.WriteAllText(Path.Combine(copies, "anna.png"), "old")
                 For Each time In {1, 2}
+                    If time = 2 Then Directory.Delete(copies, True)
                     Answer()
                     Form1.MovePicsInToolStripMenuItem.PerformClick()
                     Assert.StartsWith("2 файла са копирани", Said)
+                    Assert.Equal(File.ReadAllBytes("anna.png"), File.ReadAllBytes(Path.Combine(copies, "anna.png")))
                 Next
-                Assert.Equal({"anna.png", "boris.png"}, Directory.GetFiles(Path.Combine("C:\profiles", "images")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+                Assert.Equal({"anna.png", "boris.png"}, Directory.GetFiles(copies).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
             End Sub)
     End Sub
 
