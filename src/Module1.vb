@@ -258,9 +258,10 @@ Module Module1
 
             If IO.File.Exists(Form1.PicSet.Text) = True Then
 
-                Dim fs As New System.IO.FileStream(Form1.PicSet.Text, IO.FileMode.Open)
+                ' The image keeps its stream for as long as it lives, so the photo is read into memory
+                ' and its file is left free for ImageRW to write over.
+                Dim fs As New System.IO.MemoryStream(IO.File.ReadAllBytes(Form1.PicSet.Text))
                 Dim bmp As Image = System.Drawing.Image.FromStream(fs)
-                fs.Close()
                 Form1.PictureBox1.Image = bmp
                 ' Kept as the unmarked original; PutInPic starts from it each time, so repeated
                 ' watermarks do not stack.
