@@ -431,12 +431,17 @@ Module Module1
         Dim bp As Bitmap
         Dim photoGR As Graphics
 
-        ' Starting again from LoadPic drops any earlier watermark.
+        ' Starting again from LoadPic drops any earlier watermark, and the picture that held it is
+        ' released.
+        If Not Form1.PictureBox1.Image Is LoadPic And Not Form1.PictureBox1.Image Is Nothing Then Form1.PictureBox1.Image.Dispose()
         Form1.PictureBox1.Image = LoadPic
 
         bp = New Bitmap(Form1.PictureBox1.Image)
         photoGR = Graphics.FromImage(bp)
-        photoGR.DrawString(Form1.Name1.Text & " " & Form1.Name3.Text, New Font("Arial", WaterSize, FontStyle.Regular), WaterColor, WaterPosition1, WaterPosition2)
+        Dim WaterFont As New Font("Arial", WaterSize, FontStyle.Regular)
+        photoGR.DrawString(Form1.Name1.Text & " " & Form1.Name3.Text, WaterFont, WaterColor, WaterPosition1, WaterPosition2)
+        WaterFont.Dispose()
+        photoGR.Dispose()
 
         Form1.PictureBox1.Image = bp
         ' True stored in a Double becomes -1; ImageRW compares against True and ImageSaveAsNew
