@@ -16,7 +16,6 @@ Module Module1
     Public NameFiles As String
     Public FileToCopy As String
     Public NewCopy As String
-    Dim fullPath As String
     Public NameGenerateFile As Double
 
     Public NameopenedF As Boolean = False
@@ -360,9 +359,7 @@ Module Module1
             OpenData()
             FileToCopy = Form1.txtOpenFile.Lines(13)
 
-            fullPath = Form1.txtOpenFile.Lines(13)
-
-            Dim pname As String = IO.Path.GetFileName(fullPath)
+            Dim pname As String = IO.Path.GetFileName(FileToCopy)
 
             ' The copy keeps only the file name, so two pictures with the same name in different
             ' folders land on the same target.
