@@ -169,9 +169,8 @@ Public Class Form1
 
     Private Sub PictureBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
         If PicSet.Text <> "" Then
-            path0 = PicSet.Text
             ' The path is quoted so explorer still selects it when it contains spaces.
-            If File.Exists(path0) Then Shell("explorer /select,""" & path0 & """", AppWinStyle.NormalFocus)
+            If File.Exists(PicSet.Text) Then Shell("explorer /select,""" & PicSet.Text & """", AppWinStyle.NormalFocus)
         End If
     End Sub
 

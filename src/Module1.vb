@@ -31,7 +31,7 @@ Module Module1
 
     Public SearchText As String
 
-    Public path0, symbolchr, simvol, CreateDate, UpdDate, CountImage As String
+    Public symbolchr, simvol, CreateDate, UpdDate, CountImage As String
 
     Public Function FilesView() As Integer
 
