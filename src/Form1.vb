@@ -82,7 +82,7 @@ Public Class Form1
         ' FileOk fires before ShowDialog returns. Opening the stream checks the chosen file can be
         ' read before its path goes into PicSet. On Cancel this does not run, so PicSet keeps its
         ' previous path when ImageOpen runs.
-        Dim MyFile As Stream = OpenFileDialog1.OpenFile() : PicSet.Text = OpenFileDialog1.FileName.ToString() : If (MyFile IsNot Nothing) Then MyFile.Close()
+        Dim MyFile As Stream = OpenFileDialog1.OpenFile() : PicSet.Text = OpenFileDialog1.FileName : If (MyFile IsNot Nothing) Then MyFile.Close()
     End Sub
 
     Private Sub RemovePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemovePic.Click
