@@ -83,7 +83,7 @@ Public Class Form2
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        SaveAsNew = 0
+        UpdateCurrent = 0
         ImageOpen()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -19,7 +19,7 @@ Module Module1
     Public NameGenerateFile As Double
 
     Public NameopenedF As Boolean = False
-    Public SaveAsNew As Double = 0
+    Public UpdateCurrent As Double = 0
 
     Public WaterColor As Brush
     Public WaterSize As Integer
@@ -443,12 +443,12 @@ Module Module1
         Form1.PictureBox1.Image = bp
         ' True stored in a Double becomes -1; ImageRW compares against True and ImageSaveAsNew
         ' resets it to 0.
-        SaveAsNew = True
+        UpdateCurrent = True
     End Function
 
     Public Function ImageRW() As Integer
         On Error Resume Next
-        If SaveAsNew = True Then
+        If UpdateCurrent = True Then
             Form1.PictureBox1.Image.Save(Form1.PicSet.Text)
         End If
     End Function
@@ -478,7 +478,7 @@ Module Module1
         End If
 
         ' Clears the pending watermark so the next record save does not write over the photo file.
-        SaveAsNew = 0
+        UpdateCurrent = 0
 
         ImageOpen()
 

@@ -28,7 +28,7 @@ Module Ui
         Dim t As New Threading.Thread(
             Sub()
                 Try
-                    sex = "0" : NameopenedF = False : SaveAsNew = 0 : LoadPic = Nothing
+                    sex = "0" : NameopenedF = False : UpdateCurrent = 0 : LoadPic = Nothing
                     Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
                     body()
                 Catch ex As Exception
